@@ -1,5 +1,7 @@
 Public Class Form3
     Dim zonename, zonerow
+    ' The zone cell that each grid row came from, as empty slots get no grid row.
+    Dim zonecell(15)
 
     Private Sub Form3_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Form1 must have a current row when this opens.
@@ -12,6 +14,7 @@ Public Class Form3
             ' A code of 0 marks an empty slot and gets no grid row.
             If (code > 0) Then
                 Dim name = getchanname(code)
+                zonecell(DataGridView1.RowCount) = 2 + i
                 DataGridView1.Rows.Add(DataGridView1.RowCount + 1, name)
             End If
         Next
@@ -43,11 +46,11 @@ Public Class Form3
                 DataGridView1.Rows(x - 1).Cells(i).value = DataGridView1.Rows(x).Cells(i).value
                 DataGridView1.Rows(x).Cells(i).value = temp
             Next
-            ' Grid row x pairs with zone cell x+2, so this swaps the same two channels in Form1's
-            ' row.
-            temp = Form1.DataGridView1.Rows(zonerow).Cells(x + 1).value
-            Form1.DataGridView1.Rows(zonerow).Cells(x + 1).value = Form1.DataGridView1.Rows(zonerow).Cells(x + 2).value
-            Form1.DataGridView1.Rows(zonerow).Cells(x + 2).value = temp
+            ' Grid row x pairs with zone cell zonecell(x), so this swaps the same two channels in
+            ' Form1's row.
+            temp = Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x - 1)).value
+            Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x - 1)).value = Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x)).value
+            Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x)).value = temp
 
             ' Following the moved row lets repeated clicks keep moving the same channel.
             Me.DataGridView1.CurrentCell = Me.DataGridView1(0, x - 1)
@@ -60,7 +63,7 @@ Public Class Form3
         Dim i
         Dim x = DataGridView1.CurrentRow.Index
         Dim temp
-        ' x < 15 keeps x+3 within the last channel cell, 17.
+        ' x < 15 keeps x+1 within the 16 entries of zonecell.
         If x < 15 And x < DataGridView1.RowCount - 1 Then
 
             For i = 0 To 1
@@ -70,9 +73,9 @@ Public Class Form3
                 DataGridView1.Rows(x).Cells(i).value = temp
 
             Next
-            temp = Form1.DataGridView1.Rows(zonerow).Cells(x + 3).value
-            Form1.DataGridView1.Rows(zonerow).Cells(x + 3).value = Form1.DataGridView1.Rows(zonerow).Cells(x + 2).value
-            Form1.DataGridView1.Rows(zonerow).Cells(x + 2).value = temp
+            temp = Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x + 1)).value
+            Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x + 1)).value = Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x)).value
+            Form1.DataGridView1.Rows(zonerow).Cells(zonecell(x)).value = temp
 
             Me.DataGridView1.CurrentCell = Me.DataGridView1(0, x + 1)
 

@@ -5,11 +5,15 @@ Public Class ChannelOrderTests
         Return Enumerable.Range(0, grid.RowCount).Select(Function(r) CStr(grid.Rows(r).Cells(1).Value)).ToArray()
     End Function
 
+    ' HOME's second slot is empty here, so grid rows 1 and 2 come from the zone's third and fourth
+    ' channel cells.
     <Fact>
     Public Sub EditChannelOrderListsNamesAndMovesChannelsInTheZoneButNotPastTheFirst()
         OnOwnThread(
             Sub()
-                ShowMainWith(Sample())
+                Dim data = Sample()
+                SetZone(data, 0, "HOME", 1, 0, 2, 300)
+                ShowMainWith(data)
                 Dim form = My.Forms.Form1
                 Dim shown As String() = Nothing, afterDown As String() = Nothing, afterUp As String() = Nothing
                 Dim channels = Function() Enumerable.Range(2, 4).Select(Function(c) CInt(form.DataGridView1.Rows(0).Cells(c).Value)).ToArray()
@@ -32,11 +36,11 @@ Public Class ChannelOrderTests
                                    End Sub))
                 Assert.Equal({"ALPHA", "BRAVO", "ZULU"}, shown)
                 Assert.Equal({"ALPHA", "ZULU", "BRAVO"}, afterDown)
-                Assert.Equal({1, 300, 2, 0}, afterDownInZone)
+                Assert.Equal({1, 0, 300, 2}, afterDownInZone)
                 Assert.Equal({"ZULU", "ALPHA", "BRAVO"}, afterUp)
                 Assert.False(My.Forms.Form3.Visible)
                 Dim saved = SaveAs()
-                Assert.Equal(New Byte() {44, 1, 1, 0, 2, 0, 0, 0}, saved.Skip(ZoneStart + 32).Take(8))
+                Assert.Equal(New Byte() {44, 1, 0, 0, 1, 0, 2, 0}, saved.Skip(ZoneStart + 32).Take(8))
             End Sub)
     End Sub
 
