@@ -421,7 +421,7 @@ Partial Class Form1
         '
         'SaveFileDialog2
         '
-        Me.SaveFileDialog2.DefaultExt = "rdt"
+        Me.SaveFileDialog2.DefaultExt = "csv"
         Me.SaveFileDialog2.Filter = ".CSV Files|*.csv"
         Me.SaveFileDialog2.Title = "Export to .CSV File"
         '
