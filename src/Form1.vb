@@ -122,13 +122,11 @@ Public Class Form1
     ''' zone slots.
     ''' </summary>
     Private Sub updaterowcount()
-        Dim i, j, var, maxx As Object
+        Dim i, maxx As Object
         maxx = DataGridView1.RowCount - 1
         If maxx > 249 Then maxx = 249
         For i = 0 To maxx Step 1
-            var = DataGridView1.Rows(i).Cells(0).Value
-            j = i + 1
-            DataGridView1.Rows(i).Cells(0).Value = j
+            DataGridView1.Rows(i).Cells(0).Value = i + 1
         Next i
 
     End Sub
@@ -198,12 +196,11 @@ Public Class Form1
     End Sub
 
     Private Sub Delete()
-        Dim var, i As Object
+        Dim i As Object
         i = DataGridView1.CurrentRow.Index
         ' The last row is the grid's new-entry row, which cannot be removed, so it is excluded
         ' here.
         If DataGridView1.RowCount > 1 And i < DataGridView1.RowCount - 1 Then
-            var = DataGridView1.Rows(i).Cells(0).Value
             DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
             updaterowcount()
         End If
