@@ -223,16 +223,16 @@ Public Class Form1
     End Sub
 
     Private Sub Moveup()
-        Dim c, i, var As Object
+        Dim c, i, temp As Object
         i = DataGridView1.CurrentRow.Index
         ' Row 0 has nothing above it, and the new-entry row is not moved.
         If (i > 0 And i < DataGridView1.RowCount - 1) Then
             For c = 0 To 17 Step 1
-                var = DataGridView1.Rows((i - 1)).Cells.Item(c).value
-                DataGridView1.Rows((i - 1)).Cells.Item(c).value = DataGridView1.Rows(i).Cells.Item(c).value
-                DataGridView1.Rows(i).Cells.Item(c).value = var
+                temp = DataGridView1.Rows(i - 1).Cells.Item(c).value
+                DataGridView1.Rows(i - 1).Cells.Item(c).value = DataGridView1.Rows(i).Cells.Item(c).value
+                DataGridView1.Rows(i).Cells.Item(c).value = temp
             Next
-            DataGridView1.CurrentCell = DataGridView1(0, (i - 1))
+            DataGridView1.CurrentCell = DataGridView1(0, i - 1)
             updaterowcount()
         End If
 
@@ -244,16 +244,16 @@ Public Class Form1
     End Sub
 
     Private Sub Movedown()
-        Dim c, i, var As Object
+        Dim c, i, temp As Object
         i = DataGridView1.CurrentRow.Index
         ' Stops before swapping with the new-entry row or moving past slot 250.
         If (i < 249 And i < DataGridView1.RowCount - 2) Then
             For c = 0 To 17 Step 1
-                var = DataGridView1.Rows((i + 1)).Cells.Item(c).value
-                DataGridView1.Rows((i + 1)).Cells.Item(c).value = DataGridView1.Rows(i).Cells.Item(c).value
-                DataGridView1.Rows(i).Cells.Item(c).value = var
+                temp = DataGridView1.Rows(i + 1).Cells.Item(c).value
+                DataGridView1.Rows(i + 1).Cells.Item(c).value = DataGridView1.Rows(i).Cells.Item(c).value
+                DataGridView1.Rows(i).Cells.Item(c).value = temp
             Next
-            DataGridView1.CurrentCell = DataGridView1(0, (i + 1))
+            DataGridView1.CurrentCell = DataGridView1(0, i + 1)
             updaterowcount()
         End If
     End Sub
